@@ -102,6 +102,8 @@ Partial Public Class FOknoAutoLisp
         End If
 
         Me.Text = NamePrograma
+        ' From here on, choosing a profile or a language in the menu is the user's choice.
+        UserFormInitialize = True
     End Sub
 
     Private Sub FOknoAutoLisp_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

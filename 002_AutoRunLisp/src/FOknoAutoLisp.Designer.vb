@@ -134,7 +134,7 @@ Partial Class FOknoAutoLisp
     Friend WithEvents Button_OtmetitInversia As System.Windows.Forms.Button
 
     Private OldSelectedTab As Integer
-    Private colX As List(Of Integer) 'Переменная для сортировки Таблицы
+    Private colX As New List(Of Integer) 'Переменная для сортировки Таблицы
     Private PerenosimStroku As Boolean 'Переменная для перетаскивания строки
     Private fromIndex As Integer 'Переменная для перетаскивания строки
     Private dragIndex As Integer 'Переменная для перетаскивания строки
