@@ -12,9 +12,9 @@ Module FOknoAutoLispModulSpisokFile 'ФОКНОАвтоЛИСП МОДУЛЬСП
         With FOknoAutoLisp.Tablica
             ' Count holds the last row index written by SubSaveSpisok, not the row total, so the
             ' loop runs to KolVo inclusive. For example, 3 rows give keys 0 to 2 and Count 2.
-            Dim KolVo As Integer = UniGetINI(FileOpen, KolVOControl, "Count", "0") ' Число записей КолВо
-            ' When Count is missing or 0, the table is left as it was.
-            If KolVo > 0 Then
+            Dim KolVo As Integer = UniGetINI(FileOpen, KolVOControl, "Count", "-1") ' Число записей КолВо
+            ' When Count is missing, the table is left as it was. A list of one row has Count 0.
+            If KolVo >= 0 Then
                 .Rows.Clear()
                 Dim Nomer As Integer = 0
                 For a As Integer = 0 To KolVo
