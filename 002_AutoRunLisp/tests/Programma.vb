@@ -30,9 +30,10 @@ Public Class Programma
         Potok.SetApartmentState(Threading.ApartmentState.STA)
         Potok.Start()
         Dim Srok As Date = Now.AddSeconds(60)
+        Dim Bilo = OtkritieFormi()
         Do While Forma Is Nothing OrElse Not Forma.IsHandleCreated OrElse Not Forma.Visible
             If Now > Srok Then Throw New TimeoutException("The main window did not open.")
-            Forma = OtkritieFormi.OfType(Of FOknoAutoLisp).FirstOrDefault(Function(F) Not F.IsDisposed)
+            Forma = OtkritieFormi.OfType(Of FOknoAutoLisp).FirstOrDefault(Function(F) Not Bilo.Contains(F) AndAlso Not F.IsDisposed)
             Threading.Thread.Sleep(50)
         Loop
     End Sub
@@ -40,7 +41,7 @@ Public Class Programma
     ' Closes the window through its menu, as a user does, and waits for the program to end.
     Public Sub Zakrit()
         Na(Sub() Forma.MnuExit.PerformClick())
-        If Not Potok.Join(30000) Then Throw New TimeoutException("The program did not end.")
+        If Not Potok.Join(15000) Then Throw New TimeoutException("The program did not end.")
     End Sub
 
     Public Sub Na(ByVal Deistvie As Action)
@@ -52,7 +53,7 @@ Public Class Programma
                                                   Oshibka = ex
                                               End Try
                                           End Sub)
-        If Not Vipolneno.AsyncWaitHandle.WaitOne(120000) Then Throw New TimeoutException("A step did not end.")
+        If Not Vipolneno.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("A step did not end.")
         If Oshibka IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Oshibka).Throw()
     End Sub
 
@@ -88,12 +89,22 @@ Public Class Programma
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Zakrivaem = True
         Try
             If Potok.IsAlive Then Zakrit()
-        Finally
-            Otvetchik.Dispose()
-            IO.Directory.Delete(Papka, True)
+        Catch
+            ' A failed step may still hold the window; it is closed below, and the test has failed.
         End Try
+        Dim Srok As Date = Now.AddSeconds(15)
+        Do While Potok.IsAlive AndAlso Now < Srok
+            Try
+                Forma.BeginInvoke(Sub() Forma.Close())
+            Catch
+            End Try
+            Potok.Join(500)
+        Loop
+        Otvetchik.Dispose()
+        IO.Directory.Delete(Papka, True)
     End Sub
 
     Private Shared Function OtkritieFormi() As Form()
@@ -104,38 +115,44 @@ Public Class Programma
         End Try
     End Function
 
-    ' A dialog is any other modal window; each showing is answered once, on the window's thread.
+    ' A dialog is any other modal window of this program; each showing is answered once, and all
+    ' are cancelled while the program is being closed.
     Private ReadOnly Otvecheno As New HashSet(Of Form)
+    Private Zakrivaem As Boolean
     Private Sub NaitiDialog(ByVal Sostoianie As Object)
         For Each F In OtkritieFormi()
             If TypeOf F Is FOknoAutoLisp OrElse Not F.Visible OrElse Not F.Modal OrElse Not F.IsHandleCreated Then Continue For
             SyncLock Otvecheno
-                If Not Otvecheno.Add(F) Then Continue For
+                If Not Otvecheno.Add(F) AndAlso Not Zakrivaem Then Continue For
             End SyncLock
-            Dim Otvet As Action(Of Form) = Sub(D) D.DialogResult = DialogResult.Cancel
-            SyncLock Otvety
-                If Otvety.Count > 0 Then Otvet = Otvety.Dequeue
-            End SyncLock
-            F.BeginInvoke(Sub()
-                              ' The same window may be shown again; it is answered again once it has closed.
-                              Dim Skrit As EventHandler = Nothing
-                              Skrit = Sub()
-                                          If F.Visible Then Exit Sub
-                                          RemoveHandler F.VisibleChanged, Skrit
-                                          SyncLock Otvecheno
-                                              Otvecheno.Remove(F)
-                                          End SyncLock
-                                      End Sub
-                              AddHandler F.VisibleChanged, Skrit
-                              Dim Tekst As String = TekstDialoga(F)
-                              If Tekst IsNot Nothing Then
-                                  SyncLock Soobshenia
-                                      Soobshenia.Add(Tekst)
-                                  End SyncLock
-                              End If
-                              Otvet(F)
-                          End Sub)
+            F.BeginInvoke(Sub() OtvetitNa(F))
         Next
+    End Sub
+
+    ' Runs on the dialog's own thread.
+    Private Sub OtvetitNa(ByVal F As Form)
+        If Threading.Thread.CurrentThread IsNot Potok OrElse Not F.Visible Then Exit Sub
+        Dim Otvet As Action(Of Form) = Sub(D) D.DialogResult = DialogResult.Cancel
+        SyncLock Otvety
+            If Otvety.Count > 0 AndAlso Not Zakrivaem Then Otvet = Otvety.Dequeue
+        End SyncLock
+        ' The same window may be shown again; it is answered again once it has closed.
+        Dim Skrit As EventHandler = Nothing
+        Skrit = Sub()
+                    If F.Visible Then Exit Sub
+                    RemoveHandler F.VisibleChanged, Skrit
+                    SyncLock Otvecheno
+                        Otvecheno.Remove(F)
+                    End SyncLock
+                End Sub
+        AddHandler F.VisibleChanged, Skrit
+        Dim Tekst As String = TekstDialoga(F)
+        If Tekst IsNot Nothing Then
+            SyncLock Soobshenia
+                Soobshenia.Add(Tekst)
+            End SyncLock
+        End If
+        Otvet(F)
     End Sub
 
     ' A message box's text or an input box's prompt; Nothing for the other dialogs.
