@@ -25,12 +25,12 @@ Public Class Programma
 
     Public Sub Zapustit()
         Forma = Nothing
+        Dim Bilo = OtkritieFormi()
         Potok = New Threading.Thread(Sub() ModulStart.Main())
         Potok.IsBackground = True
         Potok.SetApartmentState(Threading.ApartmentState.STA)
         Potok.Start()
         Dim Srok As Date = Now.AddSeconds(60)
-        Dim Bilo = OtkritieFormi()
         Do While Forma Is Nothing OrElse Not Forma.IsHandleCreated OrElse Not Forma.Visible
             If Now > Srok Then Throw New TimeoutException("The main window did not open.")
             Forma = OtkritieFormi.OfType(Of FOknoAutoLisp).FirstOrDefault(Function(F) Not Bilo.Contains(F) AndAlso Not F.IsDisposed)
