@@ -118,15 +118,25 @@ Public Class JobTests
     Public Sub ChooseSteps_FilePickersFillTheirBoxesAndCancelKeepsThem()
         Using P As New Programma
             Dim Lisp = P.Fail("run.lsp"), Script = P.Fail("run.scr")
-            P.Na(Sub() P.Forma.Text_PutLispFile2.Text = "kept.lsp")
-            P.Otvetit(Lisp, DialogResult.Cancel, Script)
             P.Na(Sub()
-                     P.Forma.Button_GetFileLisp1.PerformClick()
-                     P.Forma.Button_GetFileLisp2.PerformClick()
-                     P.Forma.TabViborImport.SelectedTab = P.Forma.TabPageScript
-                     P.Forma.Button_GetFileScript3.PerformClick()
+                     P.Forma.Text_PutLispFile2.Text = "kept.lsp"
+                     P.Forma.Text_PutScriptFile3.Text = "kept.scr"
                  End Sub)
-            Assert.Equal({Lisp, "kept.lsp", Script}, P.Iz(Function() {P.Forma.Text_PutLispFile1.Text, P.Forma.Text_PutLispFile2.Text, P.Forma.Text_PutScriptFile3.Text}))
+            P.Otvetit(Lisp, DialogResult.Cancel, Lisp, Script, Script, DialogResult.Cancel)
+            P.Na(Sub()
+                     With P.Forma
+                         .Button_GetFileLisp1.PerformClick()
+                         .Button_GetFileLisp2.PerformClick()
+                         .Button_GetFileLisp3.PerformClick()
+                         .TabViborImport.SelectedTab = .TabPageScript
+                         .Button_GetFileScript1.PerformClick()
+                         .Button_GetFileScript2.PerformClick()
+                         .Button_GetFileScript3.PerformClick()
+                     End With
+                 End Sub)
+            Assert.Equal({Lisp, "kept.lsp", Lisp, Script, Script, "kept.scr"},
+                         P.Iz(Function() {P.Forma.Text_PutLispFile1.Text, P.Forma.Text_PutLispFile2.Text, P.Forma.Text_PutLispFile3.Text,
+                                          P.Forma.Text_PutScriptFile1.Text, P.Forma.Text_PutScriptFile2.Text, P.Forma.Text_PutScriptFile3.Text}))
         End Using
     End Sub
 
@@ -275,6 +285,8 @@ Public Class JobTests
     <Fact>
     Public Sub Language_ChosenLanguageShowsAtTheNextStart()
         Using P As New Programma
+            P.Na(Sub() P.Forma.MnuLang.PerformClick())
+            Assert.True(P.Iz(Function() P.Forma.MnuLangCombo.DroppedDown))
             P.Na(Sub() P.Forma.MnuLangCombo.SelectedItem = "Russian")
             P.Zakrit()
             P.Zapustit()
