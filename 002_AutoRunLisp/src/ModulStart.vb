@@ -42,9 +42,11 @@ Module ModulStart
         With FOknoAutoLisp
             .SubStartFormAutoLisp()
             NameProfilOsnovnoi = .MnuProfilCombo.Items(0)
-            If UnicodeNaitiPapku(PutPapkaProgram & "\Profil") Then
-                For Each Papka As String In IO.Directory.GetDirectories(PutPapkaProgram & "\Profil")
-                    If Not .MnuProfilCombo.Items.Contains(IO.Path.GetFileName(Papka)) Then .MnuProfilCombo.Items.Add(IO.Path.GetFileName(Papka))
+            Dim PapkaProfilei As String = FunctPapkaProfil("")
+            If UnicodeNaitiPapku(PapkaProfilei) Then
+                For Each Papka As String In IO.Directory.GetDirectories(PapkaProfilei)
+                    Dim NameProfil As String = IO.Path.GetFileName(Papka)
+                    If Not .MnuProfilCombo.Items.Contains(NameProfil) Then .MnuProfilCombo.Items.Add(NameProfil)
                 Next
             End If
             .MnuProfilCombo.SelectedItem = NameProfilOsnovnoi
@@ -58,10 +60,15 @@ Module ModulStart
     ''' reads the profile's settings into the window.
     ''' </summary>
     Sub SubGetProfil(ByVal NameProfil As String, ByVal Zagruzit As Boolean)
-        PutPapkaProfil = PutPapkaProgram & "\Profil\" & NameProfil
+        PutPapkaProfil = FunctPapkaProfil(NameProfil)
         If UnicodeNaitiPapku(PutPapkaProfil) = False Then Call UnicodeSozdatFolder(PutPapkaProfil)
         If Zagruzit = True Then Call SubPoluchitINIFOknoAutoLisp()
     End Sub
+
+    ' The folder of the profile NameProfil; with "" the folder that holds all profiles.
+    Private Function FunctPapkaProfil(ByVal NameProfil As String) As String
+        Return PutPapkaProgram & "\Profil\" & NameProfil
+    End Function
 
     ''' <summary>
     ''' Saves the window's settings as a new profile, under a name the user gives, and selects it.
@@ -70,7 +77,7 @@ Module ModulStart
         With FOknoAutoLisp
             Dim NameProfil As String = InputBox(.MSGInterNameProfil.Text, NamePrograma)
             If NameProfil = "" Then Exit Sub
-            If UnicodeNaitiPapku(PutPapkaProgram & "\Profil\" & NameProfil) = True Then
+            If UnicodeNaitiPapku(FunctPapkaProfil(NameProfil)) = True Then
                 If MsgBox(.MSGZamenitProfil.Text & " " & NameProfil, MsgBoxStyle.Question Or MsgBoxStyle.YesNo, NamePrograma) <> MsgBoxResult.Yes Then Exit Sub
             End If
             Call SubGetProfil(NameProfil, False)
@@ -95,7 +102,7 @@ Module ModulStart
                 Exit Sub
             End If
             If MsgBox(.MSGDeleteProfil.Text & " " & NameProfil, MsgBoxStyle.Question Or MsgBoxStyle.YesNo, NamePrograma) <> MsgBoxResult.Yes Then Exit Sub
-            IO.Directory.Delete(PutPapkaProgram & "\Profil\" & NameProfil, True)
+            IO.Directory.Delete(FunctPapkaProfil(NameProfil), True)
             .MnuProfilCombo.Items.Remove(NameProfil)
             ' Selecting the default profile loads it through MnuProfilCombo_SelectedIndexChanged.
             .MnuProfilCombo.SelectedItem = NameProfilOsnovnoi
