@@ -34,7 +34,7 @@ Partial Public Class FOknoAutoLisp
         Combo_ViborZapusk.SelectedIndex = 0
 
         With Tablica
-            .ColumnCount = 4
+            .ColumnCount = 5
             .Columns(StolbecNomer).Width = 30
             .Columns(StolbecName).Width = 100
             .Columns(StolbecFullPut).Width = 100

@@ -111,11 +111,19 @@ Module ModulRun
             If AppCADPodklusen = False Then Exit Sub
             Dim AppCADMarka As String = ModulStart.AppCADMarka
             ' FILEDIA 0 makes file commands read names from the command line instead of opening
-            ' dialogs, which would halt a batch.
+            ' dialogs, which would halt a batch. The values before the run are kept to set back.
+            Dim AppCADFILEDIAZnach2 As Short = AppCADDokument.GetVariable("FILEDIA")
             Dim AppCADFILEDIAZnach As Short = 0 : AppCADDokument.SetVariable("FILEDIA", AppCADFILEDIAZnach)
-            ' SECURELOAD 0 lets the chosen LISP files load without a trust prompt.
-            Dim AppCADSECURELOADZnach As Short = 0 : AppCADDokument.SetVariable("SECURELOAD", AppCADSECURELOADZnach)
+            ' The folders of the chosen LISP files are added to TRUSTEDPATHS, so those files load
+            ' without a trust prompt while SECURELOAD keeps guarding any other code.
+            Dim AppCADTRUSTEDPATHSZnach2 As String = AppCADDokument.GetVariable("TRUSTEDPATHS")
+            Dim AppCADTRUSTEDPATHSZnach As String = AppCADTRUSTEDPATHSZnach2
+            If .Check_LispNomer1.Checked = True Then AppCADTRUSTEDPATHSZnach &= ";" & IO.Path.GetDirectoryName(.Text_PutLispFile1.Text)
+            If .Check_LispNomer2.Checked = True Then AppCADTRUSTEDPATHSZnach &= ";" & IO.Path.GetDirectoryName(.Text_PutLispFile2.Text)
+            If .Check_LispNomer3.Checked = True Then AppCADTRUSTEDPATHSZnach &= ";" & IO.Path.GetDirectoryName(.Text_PutLispFile3.Text)
+            AppCADDokument.SetVariable("TRUSTEDPATHS", AppCADTRUSTEDPATHSZnach)
             ' PEDITACCEPT 1 lets PEDIT turn lines and arcs into polylines without asking.
+            Dim AppCADPEDITACCEPTZnach2 As Short = AppCADDokument.GetVariable("PEDITACCEPT")
             Dim AppCADPEDITACCEPTZnach As Short = 1 : AppCADDokument.SetVariable("PEDITACCEPT", AppCADPEDITACCEPTZnach)
             SaveAsVersia = FunctSaveAsVersia().SaveAsVersia
             SaveAsDWGorDXF = FunctSaveAsVersia().SaveAsDWGorDXF
@@ -124,9 +132,10 @@ Module ModulRun
             ' Processing may leave another drawing active, so the helper document is activated
             ' before its variables are changed.
             AppCADDokument.Activate()
-            ' FILEDIA and SECURELOAD are set to 1 here, not to the values they had before the run.
-            Dim AppCADFILEDIAZnach2 As Short = 1 : AppCADDokument.SetVariable("FILEDIA", AppCADFILEDIAZnach2)
-            Dim AppCADSECURELOADZnach2 As Short = 1 : AppCADDokument.SetVariable("SECURELOAD", AppCADSECURELOADZnach2)
+            ' FILEDIA, TRUSTEDPATHS and PEDITACCEPT are set back to the values they had before the run.
+            AppCADDokument.SetVariable("FILEDIA", AppCADFILEDIAZnach2)
+            AppCADDokument.SetVariable("TRUSTEDPATHS", AppCADTRUSTEDPATHSZnach2)
+            AppCADDokument.SetVariable("PEDITACCEPT", AppCADPEDITACCEPTZnach2)
             ' Close(False) discards the helper document without saving it.
             AppCADDokument.Close(False)
             SubNEPoverhVsehProgram(FOknoAutoLisp)

@@ -72,7 +72,11 @@ Module ModulRunStart
                 Application.DoEvents()
 
 
+                Err.Clear()
                 Call AppCAD.Application.Documents.Open(PolniiPutFail)
+                ' A drawing that does not open is skipped, so no other open drawing is saved under
+                ' its name or marked as done.
+                If Err.Number <> 0 Then Continue For
 
                 ' The steps below act on ThisDrawing, taken from ActiveDocument, so they rely on
                 ' the drawing just opened being the active one.

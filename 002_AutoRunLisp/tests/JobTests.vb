@@ -24,7 +24,8 @@ Public Class JobTests
                          Assert.Equal("The CAD program's default", .Combo_SaveVersia.Text)
                          Assert.Equal("English", .MnuLangCombo.Text)
                          Assert.Equal("Default", .MnuProfilCombo.Text)
-                         Assert.Equal({"No.", "Name", "Path", "Done"}, .Tablica.Columns.Cast(Of DataGridViewColumn).Select(Function(C) C.HeaderText))
+                         Assert.Equal({"No.", "Name", "Path", "Done", "Name only"}, .Tablica.Columns.Cast(Of DataGridViewColumn).Select(Function(C) C.HeaderText))
+                         Assert.False(.Tablica.Columns(StolbecTolkoName).Visible)
                      End With
                  End Sub)
             Assert.True(IO.Directory.Exists(IO.Path.Combine(P.Papka, "config", "AutoRunLisp", "Profil", "Default")))
@@ -165,10 +166,14 @@ Public Class JobTests
     <Fact>
     Public Sub Run_SendsTheStepsToEachDrawingSavesTicksAndLogsIt()
         Using P As New Programma
-            Dim A = P.Fail("dwg/a.dwg", "drawing a" & vbLf), B = P.Fail("dwg/b.dwg", "drawing b" & vbLf)
+            Dim A = P.Fail("dwg/a.dwg", "drawing a" & vbLf), B = P.Fail("dwg/b.dwg", "drawing b" & vbLf), C = P.Fail("dwg/c.dwg")
+            ' Code that loads itself with the drawings of a folder runs only where the CAD program trusts it.
+            P.Fail("dwg/acaddoc.lsp")
             Dim Lisp = P.Fail("run.lsp"), Script = P.Fail("run.scr"), Log = IO.Path.Combine(P.Papka, "log")
             IO.Directory.CreateDirectory(Log)
             DobavitPapku(P, IO.Path.GetDirectoryName(A))
+            ' A drawing that does not open is skipped, and no other drawing is saved under its name.
+            IO.File.Delete(C)
             P.Na(Sub()
                      With P.Forma
                          .Check_LispNomer1.Checked = True : .Text_PutLispFile1.Text = Lisp : .Text_CommandStartLisp1.Text = "RUNIT"
@@ -184,10 +189,11 @@ Public Class JobTests
             Dim Shagi = "(load""" & Lisp & """)" & vbLf & "RUNIT" & vbLf & "(command ""_ZOOM""""_E"")" & vbLf & "_.SCRIPT """ & Script & """" & vbLf
             Assert.Equal("drawing a" & vbLf & Shagi, IO.File.ReadAllText(IO.Path.Combine(P.Papka, "dwg", "a (1).dwg")).Replace(vbCr, ""))
             Assert.Equal("drawing b" & vbLf & Shagi, IO.File.ReadAllText(IO.Path.Combine(P.Papka, "dwg", "b (1).dwg")).Replace(vbCr, ""))
-            Assert.Equal({"True", "True"}, Stroki(P, StolbecStart))
+            Assert.Equal({"True", "True", "False"}, Stroki(P, StolbecStart))
+            Assert.False(IO.File.Exists(C))
             Assert.Equal({"Processing completed."}, P.Soobshenia)
             Dim LogFail = Assert.Single(IO.Directory.GetFiles(Log))
-            Assert.Equal("2;:;b.dwg;:;" & B & ";:;True", kdmndll.ModulAPIUnicode.UniGetINI(LogFail, "List", "1", ""))
+            Assert.Equal("2;:;b.dwg;:;" & B & ";:;True;:;", kdmndll.ModulAPIUnicode.UniGetINI(LogFail, "List", "1", ""))
             ' The ticked rows are done, so a second start skips them.
             P.Otvetit(DialogResult.OK)
             P.Na(Sub() P.Forma.Button_Start.PerformClick())

@@ -68,7 +68,7 @@ Public Class RuleTests
                      P.Forma.Button_OpenSpisokFile.PerformClick()
                  End Sub)
             Assert.Equal({"a.dwg"}, P.Iz(Function() P.Forma.Tablica.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(StolbecName).Value)).ToArray))
-            Assert.Equal({"0=1;:;a.dwg;:;" & IO.Path.Combine(P.Papka, "dwg", "a.dwg") & ";:;False", "Count=0", "Key=kept", "[List]", "[Other]"},
+            Assert.Equal({"0=1;:;a.dwg;:;" & IO.Path.Combine(P.Papka, "dwg", "a.dwg") & ";:;False;:;", "Count=0", "Key=kept", "[List]", "[Other]"},
                          IO.File.ReadAllLines(Spisok).OrderBy(Function(S) S, StringComparer.Ordinal))
         End Using
     End Sub
