@@ -155,7 +155,7 @@ Partial Public Class FOknoAutoLisp
             MsgBox(MSGNotFoundFolderLog.Text, MsgBoxStyle.Exclamation, NamePrograma)
             Exit Sub
         End If
-        Call Process.Start("explorer", Text_LogFolder.Text)
+        Call Process.Start("explorer", """" & Text_LogFolder.Text & """")
     End Sub
 
     Private Sub Combo_VersiaCAD_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_VersiaCAD.SelectedIndexChanged

@@ -98,8 +98,8 @@ Module ModulRunStart
                     MsgBox(FOknoAutoLisp.MSGStopAfterClose.Text, vbOKOnly + vbInformation + vbSystemModal, NamePrograma)
                 End If
 
-                ' With the replace option this is the source path itself, so the source file is
-                ' overwritten.
+                ' With the replace option this is the source path with the chosen format's
+                ' extension, so a source of that type is overwritten.
                 FileNameSave = FunctGetDocFullName(Name1, PolniiPutFail, SaveAsALL)
 
                 AddProgressText("Save File ...")
@@ -134,7 +134,7 @@ Module ModulRunStart
             If FOknoAutoLisp.Check_OpenFolderPosleRun.Checked = True Then
                 ' FileNameSave holds the path of the last file saved, so only that file is
                 ' selected in Explorer.
-                Call Process.Start("explorer", "/select, " & FileNameSave)
+                Call Process.Start("explorer", "/select,""" & FileNameSave & """")
             End If
 
             FOknoAutoLisp.FileProgress.Value = 0
@@ -735,9 +735,11 @@ Module ModulRunStart
 
             st4 = Replace(st5, vbCrLf, " ")
 
-            st1 = Replace(st1, st5, st4)
+            ' Only this quoted part is replaced, and the search goes on after its closing quote,
+            ' which moves left as each line break becomes one space.
+            st1 = Left(st1, s1) & st4 & Mid(st1, s2)
 
-            s1 = s2 + 1
+            s1 = s1 + Len(st4) + 2
         Next
 
         st3 = ""
@@ -819,8 +821,9 @@ Module ModulRunStart
 
                     End If
 
-                    ' Returned as is, so DWGDXF is ignored and no new name is built.
-                    Return PolniiPutFail
+                    ' The source path with the extension of the chosen format, so a drawing saved
+                    ' in another format does not overwrite the source under the wrong extension.
+                    Return System.IO.Path.ChangeExtension(PolniiPutFail, DWGDXF)
 
             End Select
 
