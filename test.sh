@@ -8,7 +8,7 @@ export MONO_IOMAP=all
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 out=$(mktemp)
 set +e
-mono "$runner" 002_AutoRunLisp/tests/bin/Debug/net48/AutoRunLisp.Tests.dll -noshadow | tee "$out"
+mono "$runner" AutoRunLisp.Tests/bin/Debug/net48/AutoRunLisp.Tests.dll -noshadow | tee "$out"
 status=${PIPESTATUS[0]}
 grep -oE 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$out" | awk -F'[ ,]+' '{print $2-$4-$6-$8 " passed, " $4+$6 " failed"}'
 rm -f "$out"
