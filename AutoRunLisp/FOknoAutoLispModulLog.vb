@@ -4,7 +4,7 @@ Module FOknoAutoLispModulLog
     ''' Builds a timestamped log path inside the folder named on the form. Proverka reports whether
     ''' that folder exists, but the path is returned either way.
     ''' </summary>
-    Public Function SubGetNameFileLog(ByRef Proverka As Boolean) As String
+    Public Function FunctGetNameFileLog(ByRef Proverka As Boolean) As String
         On Error Resume Next
         Dim PutFolder As String = FOknoAutoLisp.Text_LogFolder.Text
         If IO.Directory.Exists(PutFolder) Then
@@ -16,7 +16,7 @@ Module FOknoAutoLispModulLog
         ' Hyphens replace colons because ':' is not allowed in Windows file names. Two calls
         ' within the same second give the same name.
         Dim PutLogFail As String = PutFolder & "\AutoRunLisp - " & Format(Vrema, "dd-MM-yyyy HH-mm-ss") & ".log"
-        SubGetNameFileLog = PutLogFail
+        FunctGetNameFileLog = PutLogFail
     End Function
 
 

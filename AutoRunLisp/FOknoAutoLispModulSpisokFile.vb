@@ -8,27 +8,27 @@ Module FOknoAutoLispModulSpisokFile 'ФОКНОАвтоЛИСП МОДУЛЬСП
         Dim FileOpen As String = FunctionDialogOpenFail() 'Путь выбора файла
         ' An empty string means the dialog was cancelled. No message is shown then.
         If FileOpen = "" Then Exit Sub
-        Dim KolVOControl As String = "List"
+        Dim NameSection As String = "List"
         With FOknoAutoLisp.Tablica
             ' Count holds the last row index written by SubSaveSpisok, not the row total, so the
             ' loop runs to KolVo inclusive. For example, 3 rows give keys 0 to 2 and Count 2.
-            Dim KolVo As Integer = UniGetINI(FileOpen, KolVOControl, "Count", "-1") ' Число записей КолВо
+            Dim KolVo As Integer = UniGetINI(FileOpen, NameSection, "Count", "-1") ' Число записей КолВо
             ' When Count is missing, the table is left as it was. A list of one row has Count 0.
             If KolVo >= 0 Then
                 .Rows.Clear()
                 Dim Nomer As Integer = 0
                 For a As Integer = 0 To KolVo
-                    Dim Strela As String = UniGetINI(FileOpen, KolVOControl, a, "") ' Запись строки 
+                    Dim Stroka As String = UniGetINI(FileOpen, NameSection, a, "") ' Запись строки 
                     ' Entries without the ";:;" separator are skipped. Nomer advances only on
                     ' added rows, so the rows stay contiguous.
-                    If InStr(1, Strela, ";:;", vbTextCompare) <> 0 Then
+                    If InStr(1, Stroka, ";:;", vbTextCompare) <> 0 Then
                         .Rows.Add()        'Добавление строки
-                        Dim StrelaSplit = Split(Strela, ";:;")
-                        For i2 As Integer = 0 To .Columns.Count - 1 Step 1
+                        Dim StrokaSplit = Split(Stroka, ";:;")
+                        For i As Integer = 0 To .Columns.Count - 1 Step 1
                             ' Fields beyond the column count are dropped, and missing fields leave
                             ' those cells unset.
-                            If i2 <= UBound(StrelaSplit) Then .Item(i2, Nomer).Value = CStr(StrelaSplit(i2))
-                        Next i2
+                            If i <= UBound(StrokaSplit) Then .Item(i, Nomer).Value = CStr(StrokaSplit(i))
+                        Next i
                         Nomer += 1
                     End If
                 Next a
@@ -44,24 +44,24 @@ Module FOknoAutoLispModulSpisokFile 'ФОКНОАвтоЛИСП МОДУЛЬСП
         If FileSave = "" Then Exit Sub
         With FOknoAutoLisp.Tablica
             If .RowCount > 0 Then
-                Dim KolVOControl As String = "List"
+                Dim NameSection As String = "List"
                 ' Deleting the section first removes numbered keys left over from a longer earlier
                 ' list.
-                Call SubDeleteSectionINI(FileSave, KolVOControl)
+                Call SubDeleteSectionINI(FileSave, NameSection)
                 For A As Integer = 0 To .RowCount - 1 Step 1
                     ' This is rewritten on each pass and ends as RowCount - 1, the last index.
-                    Call UniWriteINI(FileSave, KolVOControl, "Count", A)
-                    Dim StrelaList As String = "" 'Типа строка нулевая
+                    Call UniWriteINI(FileSave, NameSection, "Count", A)
+                    Dim Stroka As String = "" 'Типа строка нулевая
                     For B As Integer = 0 To .Columns.Count - 1 Step 1
                         If B = 0 Then
-                            StrelaList = StrelaList & .Item(B, A).Value
+                            Stroka = Stroka & .Item(B, A).Value
                         Else
                             ' Cell text must not contain ";:;", or it splits into extra fields on
                             ' load.
-                            StrelaList = StrelaList & ";:;" & .Item(B, A).Value
+                            Stroka = Stroka & ";:;" & .Item(B, A).Value
                         End If
                     Next
-                    Call UniWriteINI(FileSave, KolVOControl, A, StrelaList) 'Запись в ini строки
+                    Call UniWriteINI(FileSave, NameSection, A, Stroka) 'Запись в ini строки
                 Next A
             End If
         End With

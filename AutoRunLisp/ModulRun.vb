@@ -112,18 +112,18 @@ Module ModulRun
             Dim AppCADMarka As String = ModulStart.AppCADMarka
             ' FILEDIA 0 makes file commands read names from the command line instead of opening
             ' dialogs, which would halt a batch. The values before the run are kept to set back.
-            Dim AppCADFILEDIAZnach2 As Short = AppCADDokument.GetVariable("FILEDIA")
+            Dim AppCADFILEDIAPrezhnee As Short = AppCADDokument.GetVariable("FILEDIA")
             Dim AppCADFILEDIAZnach As Short = 0 : AppCADDokument.SetVariable("FILEDIA", AppCADFILEDIAZnach)
             ' The folders of the chosen LISP files are added to TRUSTEDPATHS, so those files load
             ' without a trust prompt while SECURELOAD keeps guarding any other code.
-            Dim AppCADTRUSTEDPATHSZnach2 As String = AppCADDokument.GetVariable("TRUSTEDPATHS")
-            Dim AppCADTRUSTEDPATHSZnach As String = AppCADTRUSTEDPATHSZnach2
+            Dim AppCADTRUSTEDPATHSPrezhnee As String = AppCADDokument.GetVariable("TRUSTEDPATHS")
+            Dim AppCADTRUSTEDPATHSZnach As String = AppCADTRUSTEDPATHSPrezhnee
             If .Check_LispNomer1.Checked = True Then AppCADTRUSTEDPATHSZnach &= ";" & IO.Path.GetDirectoryName(.Text_PutLispFile1.Text)
             If .Check_LispNomer2.Checked = True Then AppCADTRUSTEDPATHSZnach &= ";" & IO.Path.GetDirectoryName(.Text_PutLispFile2.Text)
             If .Check_LispNomer3.Checked = True Then AppCADTRUSTEDPATHSZnach &= ";" & IO.Path.GetDirectoryName(.Text_PutLispFile3.Text)
             AppCADDokument.SetVariable("TRUSTEDPATHS", AppCADTRUSTEDPATHSZnach)
             ' PEDITACCEPT 1 lets PEDIT turn lines and arcs into polylines without asking.
-            Dim AppCADPEDITACCEPTZnach2 As Short = AppCADDokument.GetVariable("PEDITACCEPT")
+            Dim AppCADPEDITACCEPTPrezhnee As Short = AppCADDokument.GetVariable("PEDITACCEPT")
             Dim AppCADPEDITACCEPTZnach As Short = 1 : AppCADDokument.SetVariable("PEDITACCEPT", AppCADPEDITACCEPTZnach)
             SaveAsVersia = FunctSaveAsVersia().SaveAsVersia
             SaveAsDWGorDXF = FunctSaveAsVersia().SaveAsDWGorDXF
@@ -133,9 +133,9 @@ Module ModulRun
             ' before its variables are changed.
             AppCADDokument.Activate()
             ' FILEDIA, TRUSTEDPATHS and PEDITACCEPT are set back to the values they had before the run.
-            AppCADDokument.SetVariable("FILEDIA", AppCADFILEDIAZnach2)
-            AppCADDokument.SetVariable("TRUSTEDPATHS", AppCADTRUSTEDPATHSZnach2)
-            AppCADDokument.SetVariable("PEDITACCEPT", AppCADPEDITACCEPTZnach2)
+            AppCADDokument.SetVariable("FILEDIA", AppCADFILEDIAPrezhnee)
+            AppCADDokument.SetVariable("TRUSTEDPATHS", AppCADTRUSTEDPATHSPrezhnee)
+            AppCADDokument.SetVariable("PEDITACCEPT", AppCADPEDITACCEPTPrezhnee)
             ' Close(False) discards the helper document without saving it.
             AppCADDokument.Close(False)
             SubNEPoverhVsehProgram(FOknoAutoLisp)

@@ -22,7 +22,7 @@ Module ModulRunStart
         On Error Resume Next
         Dim ReturnSohranenie As Boolean
         Dim NameLog = ""
-        Dim Name1, PolniiPutFail As String
+        Dim NameFail, PolniiPutFail As String
         Dim Kol_Vo_File As Integer = 0
         Dim FileNameSave As String = ""
 
@@ -30,7 +30,7 @@ Module ModulRunStart
         With FOknoAutoLisp
 
             If .Check_LogFolder.Checked = True Then
-                NameLog = SubGetNameFileLog(ReturnSohranenie)
+                NameLog = FunctGetNameFileLog(ReturnSohranenie)
             End If
 
             ' This is the last row index. With 3 rows the loop runs n = 0, 1, 2.
@@ -59,7 +59,7 @@ Module ModulRunStart
                 'выделяем нужно строку
                 FOknoAutoLisp.Tablica.CurrentCell = FOknoAutoLisp.Tablica.Rows(n).Cells(StolbecName)
 
-                Name1 = FOknoAutoLisp.Tablica.Item(StolbecName, n).Value
+                NameFail = FOknoAutoLisp.Tablica.Item(StolbecName, n).Value
                 PolniiPutFail = FOknoAutoLisp.Tablica.Item(StolbecFullPut, n).Value
 
                 Dim PutFailSlesh = Replace(PolniiPutFail, "\", "\\")
@@ -100,7 +100,7 @@ Module ModulRunStart
 
                 ' With the replace option this is the source path with the chosen format's
                 ' extension, so a source of that type is overwritten.
-                FileNameSave = FunctGetDocFullName(Name1, PolniiPutFail, SaveAsALL)
+                FileNameSave = FunctGetDocFullName(NameFail, PolniiPutFail, SaveAsALL)
 
                 AddProgressText("Save File ...")
 
@@ -480,10 +480,10 @@ Module ModulRunStart
                 ' Numbers are separated by "/" and run in the given order, repeats included.
                 ' "3/1/7" runs Lisp 3, Lisp 1, then Command 7, and "1/1" runs Lisp 1 twice.
                 ' Numbers outside 1-9 match no case and are skipped.
-                Dim Stroka3 = Split(Line1, "/")
+                Dim Nomera = Split(Line1, "/")
                 Dim Stroka4 As String
-                For i = LBound(Stroka3) To UBound(Stroka3)
-                    Stroka4 = Stroka3(i)
+                For i = LBound(Nomera) To UBound(Nomera)
+                    Stroka4 = Nomera(i)
                     Select Case Stroka4
                         Case 1
                             SubRunLisp(1)
@@ -687,7 +687,7 @@ Module ModulRunStart
 
                         ' If the conversion raises an error, On Error Resume Next skips this
                         ' assignment and the raw text goes into (command ...) unchanged.
-                        TextCommand = SubConvertCommand(TextCommand)
+                        TextCommand = FunctConvertCommand(TextCommand)
 
                         CommandLoadCommand = "(command " & TextCommand & ")"
                 End Select
@@ -712,56 +712,57 @@ Module ModulRunStart
     ''' outside double quotes split arguments, and spaces inside quotes stay. For example, _CIRCLE
     ''' 0,0 5 becomes "_CIRCLE""0,0""5".
     ''' </summary>
-    Private Function SubConvertCommand(ByVal TextCommand As String) As String
+    Private Function FunctConvertCommand(ByVal TextCommand As String) As String
 
         ' Every space first becomes a line break that marks an argument boundary. The loop below
         ' turns breaks inside quoted parts back into spaces.
-        Dim st1 = Replace(TextCommand, " ", vbCrLf)
+        Dim TextLines = Replace(TextCommand, " ", vbCrLf)
 
-        Dim st2 = Split(st1, Chr(34))
-        Dim st3, st4, st5 As String
-        Dim s1 As Integer = 1
-        Dim s2 As Integer = 1
+        Dim PartsByQuote = Split(TextLines, Chr(34))
+        Dim Result, QuotedPart, QuotedLines As String
+        Dim QuoteStart As Integer = 1
+        Dim QuoteEnd As Integer = 1
 
-        For i = 0 To UBound(st2)
+        For i = 0 To UBound(PartsByQuote)
 
             ' Each pass handles one quoted part, at most once per quote found by the Split above.
-            ' An opening quote with no closing one gives s2 = 0 and a negative length for Mid,
-            ' which raises an error. There is no handler here, so the error goes to SubRunCommand.
-            s1 = InStr(s1, st1, Chr(34), vbTextCompare)
-            If s1 = 0 Then Exit For
-            s2 = InStr(s1 + 1, st1, Chr(34), vbTextCompare)
-            st5 = Mid(st1, s1 + 1, s2 - s1 - 1)
+            ' An opening quote with no closing one gives QuoteEnd = 0 and a negative length for
+            ' Mid, which raises an error. There is no handler here, so the error goes to
+            ' SubRunCommand.
+            QuoteStart = InStr(QuoteStart, TextLines, Chr(34), vbTextCompare)
+            If QuoteStart = 0 Then Exit For
+            QuoteEnd = InStr(QuoteStart + 1, TextLines, Chr(34), vbTextCompare)
+            QuotedLines = Mid(TextLines, QuoteStart + 1, QuoteEnd - QuoteStart - 1)
 
-            st4 = Replace(st5, vbCrLf, " ")
+            QuotedPart = Replace(QuotedLines, vbCrLf, " ")
 
             ' Only this quoted part is replaced, and the search goes on after its closing quote,
             ' which moves left as each line break becomes one space.
-            st1 = Left(st1, s1) & st4 & Mid(st1, s2)
+            TextLines = Left(TextLines, QuoteStart) & QuotedPart & Mid(TextLines, QuoteEnd)
 
-            s1 = s1 + Len(st4) + 2
+            QuoteStart = QuoteStart + Len(QuotedPart) + 2
         Next
 
-        st3 = ""
-        Dim st6 = Split(st1, vbCrLf)
-        For i = LBound(st6) To UBound(st6)
+        Result = ""
+        Dim Arguments = Split(TextLines, vbCrLf)
+        For i = LBound(Arguments) To UBound(Arguments)
             ' Two spaces in a row or a trailing space leave an empty piece. It becomes "", which
             ' (command) takes as Enter: "_LINE 0,0 10,0 " ends with "" to finish the line.
-            If st6(i) = "" Then
-                st3 = st3 & Chr(34) & Chr(34)
+            If Arguments(i) = "" Then
+                Result = Result & Chr(34) & Chr(34)
             Else
                 ' Quotes the user typed are dropped because each piece gets its own pair.
-                st6(i) = Replace(st6(i), Chr(34), "")
+                Arguments(i) = Replace(Arguments(i), Chr(34), "")
 
-                st3 = st3 & Chr(34) & st6(i) & Chr(34)
+                Result = Result & Chr(34) & Arguments(i) & Chr(34)
             End If
         Next
 
         ' Backslashes are doubled after quoting because a single backslash starts an escape in an
         ' AutoLISP string. C:\a becomes C:\\a.
-        st3 = Replace(st3, "\", "\\")
+        Result = Replace(Result, "\", "\\")
 
-        Return st3
+        Return Result
 
     End Function
 
