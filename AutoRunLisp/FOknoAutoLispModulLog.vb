@@ -12,11 +12,9 @@ Module FOknoAutoLispModulLog
         Else
             Proverka = False
         End If
-        Dim Vrema As DateTime = Now
         ' Hyphens replace colons because ':' is not allowed in Windows file names. Two calls
         ' within the same second give the same name.
-        Dim PutLogFail As String = PutFolder & "\AutoRunLisp - " & Format(Vrema, "dd-MM-yyyy HH-mm-ss") & ".log"
-        FunctGetNameFileLog = PutLogFail
+        FunctGetNameFileLog = PutFolder & "\AutoRunLisp - " & Format(Now, "dd-MM-yyyy HH-mm-ss") & ".log"
     End Function
 
 

@@ -27,7 +27,7 @@ Module FOknoAutoLispModulSpisokFile 'ФОКНОАвтоЛИСП МОДУЛЬСП
                         For i As Integer = 0 To .Columns.Count - 1 Step 1
                             ' Fields beyond the column count are dropped, and missing fields leave
                             ' those cells unset.
-                            If i <= UBound(StrokaSplit) Then .Item(i, Nomer).Value = CStr(StrokaSplit(i))
+                            If i <= UBound(StrokaSplit) Then .Item(i, Nomer).Value = StrokaSplit(i)
                         Next i
                         Nomer += 1
                     End If

@@ -97,7 +97,7 @@ Module ModulRun
     ''' </summary>
     Private Sub Zapusk()
         On Error Resume Next
-        Dim AppCADNovDokument As Object, AppCADDokument As Object
+        Dim AppCADDokument As Object
         Dim SaveAsVersia As Integer
         Dim SaveAsDWGorDXF As String
         With FOknoAutoLisp
@@ -106,10 +106,9 @@ Module ModulRun
             If AppCADPodklusen = False Then Exit Sub
             ' The new document gives an active document to set variables on, even when no drawing
             ' is open.
-            AppCADNovDokument = AppCAD.Application.Documents.add
+            Call AppCAD.Application.Documents.Add()
             AppCADDokument = AppCAD.ActiveDocument
             If AppCADPodklusen = False Then Exit Sub
-            Dim AppCADMarka As String = ModulStart.AppCADMarka
             ' FILEDIA 0 makes file commands read names from the command line instead of opening
             ' dialogs, which would halt a batch. The values before the run are kept to set back.
             Dim AppCADFILEDIAPrezhnee As Short = AppCADDokument.GetVariable("FILEDIA")

@@ -62,8 +62,6 @@ Module ModulRunStart
                 NameFail = FOknoAutoLisp.Tablica.Item(StolbecName, n).Value
                 PolniiPutFail = FOknoAutoLisp.Tablica.Item(StolbecFullPut, n).Value
 
-                Dim PutFailSlesh = Replace(PolniiPutFail, "\", "\\")
-
                 AddProgressText("Open File ...")
 
                 ' DoEvents lets the form repaint the progress text and register an abort click
@@ -476,15 +474,12 @@ Module ModulRunStart
             ' This is checked separately from the option above, so if both are on, the fixed order
             ' runs first and then the numbered list.
             If .Option_ViborZapuskPoNomeru.Checked = True Then
-                Dim Line1 As String = .Text_NomerViborZapusk.Text
                 ' Numbers are separated by "/" and run in the given order, repeats included.
                 ' "3/1/7" runs Lisp 3, Lisp 1, then Command 7, and "1/1" runs Lisp 1 twice.
                 ' Numbers outside 1-9 match no case and are skipped.
-                Dim Nomera = Split(Line1, "/")
-                Dim Stroka4 As String
+                Dim Nomera = Split(.Text_NomerViborZapusk.Text, "/")
                 For i = LBound(Nomera) To UBound(Nomera)
-                    Stroka4 = Nomera(i)
-                    Select Case Stroka4
+                    Select Case Nomera(i)
                         Case 1
                             SubRunLisp(1)
                         Case 2
@@ -570,9 +565,7 @@ Module ModulRunStart
 
                 ' The start command is sent exactly as typed, after the load, so the routine it
                 ' names has been loaded by then.
-                CommandLoadLisp = CommandStartLisp
-
-                Call ThisDrawing.SendCommand(CommandLoadLisp & Chr(13))
+                Call ThisDrawing.SendCommand(CommandStartLisp & Chr(13))
                 Application.DoEvents()
 
                 ' A closing pair of Escapes ends any prompt the routine left open, so the next
@@ -774,7 +767,7 @@ Module ModulRunStart
     Function FunctGetDocFullName(ByVal NameFile As String, ByVal PolniiPutFail As String, ByVal DWGDXF As String)
         On Error Resume Next
 
-        Dim StrFullName, SaveInFolder, PutFailDokumenta, FileNameSave, StrName, StrBak As String
+        Dim SaveInFolder, PutFailDokumenta, FileNameSave, StrBak As String
 
         PutFailDokumenta = System.IO.Path.GetDirectoryName(PolniiPutFail)
         ' The base name comes from the name column, not the full path: "plan.dwg" gives "plan".
@@ -829,13 +822,9 @@ Module ModulRunStart
             End Select
 
 
-            StrName = SaveInFolder & "/" & FileNameSave & "." & DWGDXF
-
             ' The final name comes from ProverkaEstFileToNomer, given folder, base name and
             ' extension.
-            StrName = ProverkaEstFileToNomer(SaveInFolder, FileNameSave, DWGDXF)
-
-            Return StrName
+            Return ProverkaEstFileToNomer(SaveInFolder, FileNameSave, DWGDXF)
 
         End With
     End Function
