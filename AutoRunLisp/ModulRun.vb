@@ -151,7 +151,7 @@ Module ModulRun
     ''' </summary>
     Public Function FunctSaveAsVersia() As MassivVersia
         On Error Resume Next
-        Dim SvaiteKak As New MassivVersia
+        Dim Versia As New MassivVersia
         Dim AppCAD_OpenSave As Object
         ' 60 stays in effect for the brands with empty cases. It also stays if reading Preferences
         ' fails, since errors are skipped.
@@ -178,73 +178,73 @@ Module ModulRun
                     ' Even codes save as DWG and odd codes as DXF, so 60 gives dwg and 61 gives
                     ' dxf.
                     If CInt(SaveAsType) Mod 2 = 0 Then
-                        SvaiteKak.SaveAsVersia = CStr(SaveAsType)
-                        SvaiteKak.SaveAsDWGorDXF = "dwg"
+                        Versia.SaveAsVersia = CStr(SaveAsType)
+                        Versia.SaveAsDWGorDXF = "dwg"
                     Else
-                        SvaiteKak.SaveAsVersia = CStr(SaveAsType)
-                        SvaiteKak.SaveAsDWGorDXF = "dxf"
+                        Versia.SaveAsVersia = CStr(SaveAsType)
+                        Versia.SaveAsDWGorDXF = "dxf"
                     End If
                 ' Each list entry maps to a fixed code, and its extension follows the same
                 ' even/odd rule. An index of -1 or above 19 leaves both fields unset.
                 Case 1
-                    SvaiteKak.SaveAsVersia = "1"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "1"
+                    Versia.SaveAsDWGorDXF = "dxf"
                 Case 2
-                    SvaiteKak.SaveAsVersia = "4"
-                    SvaiteKak.SaveAsDWGorDXF = "dwg"
+                    Versia.SaveAsVersia = "4"
+                    Versia.SaveAsDWGorDXF = "dwg"
                 Case 3
-                    SvaiteKak.SaveAsVersia = "5"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "5"
+                    Versia.SaveAsDWGorDXF = "dxf"
                 Case 4
-                    SvaiteKak.SaveAsVersia = "8"
-                    SvaiteKak.SaveAsDWGorDXF = "dwg"
+                    Versia.SaveAsVersia = "8"
+                    Versia.SaveAsDWGorDXF = "dwg"
                 Case 5
-                    SvaiteKak.SaveAsVersia = "9"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "9"
+                    Versia.SaveAsDWGorDXF = "dxf"
                 Case 6
-                    SvaiteKak.SaveAsVersia = "12"
-                    SvaiteKak.SaveAsDWGorDXF = "dwg"
+                    Versia.SaveAsVersia = "12"
+                    Versia.SaveAsDWGorDXF = "dwg"
                 Case 7
-                    SvaiteKak.SaveAsVersia = "13"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "13"
+                    Versia.SaveAsDWGorDXF = "dxf"
                 Case 8
-                    SvaiteKak.SaveAsVersia = "24"
-                    SvaiteKak.SaveAsDWGorDXF = "dwg"
+                    Versia.SaveAsVersia = "24"
+                    Versia.SaveAsDWGorDXF = "dwg"
                 Case 9
-                    SvaiteKak.SaveAsVersia = "25"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "25"
+                    Versia.SaveAsDWGorDXF = "dxf"
                 Case 10
-                    SvaiteKak.SaveAsVersia = "36"
-                    SvaiteKak.SaveAsDWGorDXF = "dwg"
+                    Versia.SaveAsVersia = "36"
+                    Versia.SaveAsDWGorDXF = "dwg"
                 Case 11
-                    SvaiteKak.SaveAsVersia = "37"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "37"
+                    Versia.SaveAsDWGorDXF = "dxf"
                 Case 12
-                    SvaiteKak.SaveAsVersia = "48"
-                    SvaiteKak.SaveAsDWGorDXF = "dwg"
+                    Versia.SaveAsVersia = "48"
+                    Versia.SaveAsDWGorDXF = "dwg"
                 Case 13
-                    SvaiteKak.SaveAsVersia = "49"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "49"
+                    Versia.SaveAsDWGorDXF = "dxf"
                 Case 14
-                    SvaiteKak.SaveAsVersia = "60"
-                    SvaiteKak.SaveAsDWGorDXF = "dwg"
+                    Versia.SaveAsVersia = "60"
+                    Versia.SaveAsDWGorDXF = "dwg"
                 Case 15
-                    SvaiteKak.SaveAsVersia = "61"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "61"
+                    Versia.SaveAsDWGorDXF = "dxf"
                 Case 16
-                    SvaiteKak.SaveAsVersia = "64"
-                    SvaiteKak.SaveAsDWGorDXF = "dwg"
+                    Versia.SaveAsVersia = "64"
+                    Versia.SaveAsDWGorDXF = "dwg"
                 Case 17
-                    SvaiteKak.SaveAsVersia = "65"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "65"
+                    Versia.SaveAsDWGorDXF = "dxf"
                 Case 18
-                    SvaiteKak.SaveAsVersia = "70"
-                    SvaiteKak.SaveAsDWGorDXF = "dwg"
+                    Versia.SaveAsVersia = "70"
+                    Versia.SaveAsDWGorDXF = "dwg"
                 Case 19
-                    SvaiteKak.SaveAsVersia = "71"
-                    SvaiteKak.SaveAsDWGorDXF = "dxf"
+                    Versia.SaveAsVersia = "71"
+                    Versia.SaveAsDWGorDXF = "dxf"
             End Select
         End With
-        FunctSaveAsVersia = SvaiteKak
+        FunctSaveAsVersia = Versia
     End Function
 End Module
